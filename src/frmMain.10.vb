@@ -1,0 +1,58 @@
+Imports System.IO
+Imports System.Data.SQLite
+Imports Subjects.cArgument
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Private Sub OpenDocumentationFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenDocumentationFolderToolStripMenuItem.Click
+        ' Running from a build output folder drops the trailing "\bin", so "...\Subjects\bin"
+        ' opens "...\Subjects\doc".
+        If Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
+            ' For Debug/Release
+            Const cDocPath As String = "\doc"
+
+            Process.Start(Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin")) & cDocPath)
+
+        ElseIf Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
+            ' For Installer
+            Const cDocPath As String = "\doc"
+
+            Process.Start(Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj")) & cDocPath)
+
+        Else
+            Const cDocPath As String = "\doc"
+
+            ' Opens the folder in the shell; unlike history.txt below, its existence is not
+            ' checked first.
+            Process.Start(My.Application.Info.DirectoryPath & cDocPath)
+        End If
+    End Sub
+
+    Private Sub HistoryOfSubjectsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HistoryOfSubjectsToolStripMenuItem.Click
+        Dim strFilePath As String
+        Dim strDocPath As String
+        If Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
+            ' For Debug/Release
+            strDocPath = Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin"))
+
+        ElseIf Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
+            ' For Installer
+            strDocPath = Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj"))
+
+        Else
+            ' Only this branch adds "\doc"; the two branches above look for history.txt directly
+            ' in the stripped folder.
+            strDocPath = My.Application.Info.DirectoryPath & "\doc"
+        End If
+
+        strFilePath = strDocPath & "\history.txt"
+        ' Checked first so a missing file shows a message instead of Process.Start throwing.
+        If File.Exists(strFilePath) Then
+            Process.Start(strFilePath)
+        Else
+            MsgBox("File not existing:" & vbCrLf & strFilePath, MsgBoxStyle.Exclamation, "Show History")
+        End If
+    End Sub
+
+End Class
