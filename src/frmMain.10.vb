@@ -8,17 +8,17 @@ Partial Public Class frmMain
     Private Sub OpenDocumentationFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenDocumentationFolderToolStripMenuItem.Click
         ' Running from a build output folder drops the trailing "\bin", so "...\Subjects\bin"
         ' opens "...\Subjects\doc".
-        If Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
+        If Strings.Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
             ' For Debug/Release
             Const cDocPath As String = "\doc"
 
-            Process.Start(Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin")) & cDocPath)
+            Process.Start(Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin")) & cDocPath)
 
-        ElseIf Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
+        ElseIf Strings.Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
             ' For Installer
             Const cDocPath As String = "\doc"
 
-            Process.Start(Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj")) & cDocPath)
+            Process.Start(Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj")) & cDocPath)
 
         Else
             Const cDocPath As String = "\doc"
@@ -32,13 +32,13 @@ Partial Public Class frmMain
     Private Sub HistoryOfSubjectsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HistoryOfSubjectsToolStripMenuItem.Click
         Dim strFilePath As String
         Dim strDocPath As String
-        If Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
+        If Strings.Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
             ' For Debug/Release
-            strDocPath = Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin"))
+            strDocPath = Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin"))
 
-        ElseIf Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
+        ElseIf Strings.Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
             ' For Installer
-            strDocPath = Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj"))
+            strDocPath = Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj"))
 
         Else
             ' Only this branch adds "\doc"; the two branches above look for history.txt directly

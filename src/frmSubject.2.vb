@@ -5,6 +5,27 @@ Partial Public Class frmSubject
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddSubject.Click
         AddSubject()
     End Sub
+    Private Sub btnUpdateSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateSubject.Click
+        UpdateSubject()
+    End Sub
+    ''' <summary>
+    ''' Stores the form as a new subject: the row is inserted with valid 1 and today's creation date,
+    ''' then UpdateSubject writes all columns into it, closes the form and refreshes the main window.
+    ''' </summary>
+    Private Sub AddSubject()
+        If CheckIfNameIsExisting() IsNot Nothing Then
+            If MsgBox("A subject named " & txtFirstName.Text & " " & txtLastName.Text & " is already stored." & vbCrLf & "Do you want to add this subject anyway?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Add Subject") = MsgBoxResult.No Then Exit Sub
+        End If
+        Dim conn As New SQLiteConnection("Data Source=" & My.Forms.frmMain.DbFile & ";")
+        conn.Open()
+        Dim cmd As SQLiteCommand = conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO subjects (valid, createddate) VALUES (1, @createddate); SELECT last_insert_rowid();"
+        cmd.Parameters.AddWithValue("@createddate", Format(Date.Today, "yyyy-MM-dd"))
+        lblPrimaryKey.Text = "PK: " & cmd.ExecuteScalar().ToString()
+        cmd.Dispose()
+        conn.Close()
+        UpdateSubject()
+    End Sub
     ''' <summary>
     ''' Returns the dbid of a stored subject whose first and last name match the form, or Nothing
     ''' when there is no match or the lookup is skipped.

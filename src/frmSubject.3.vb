@@ -213,7 +213,7 @@ Partial Public Class frmSubject
         myDBcommand.Parameters.AddWithValue("@agrar", txtAgraR.Text)
         myDBcommand.Parameters.AddWithValue("@otherimpairments", Trim(txtOtherImpairments.Text))
         myDBcommand.Parameters.AddWithValue("@extstudies", Trim(txtExtStudies.Text))
-        myDBcommand.Parameters.AddWithValue("@aristudies", Trim(txtCalmeviaStudies.Text))
+        myDBcommand.Parameters.AddWithValue("@aristudies", Trim(txtAriStudies.Text))
         myDBcommand.Parameters.AddWithValue("@comments", Trim(txtComments.Text))
         myDBcommand.Parameters.AddWithValue("@confidentalcomments", Trim(txtConfidentalComments.Text))
         myDBcommand.Parameters.AddWithValue("@carlicense", Trim(txtCarLicense.Text))
