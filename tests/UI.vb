@@ -23,6 +23,7 @@ Public Module UI
     Public Sub RunUI(body As Action)
         Answers.Clear()
         Messages.Clear()
+        Handled.Clear()
         TempDir = Path.Combine(Path.GetTempPath(), "subjects-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(TempDir)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", TempDir)
@@ -42,16 +43,29 @@ Public Module UI
                                 Next
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("Still open after: " & String.Join(" | ", Messages))
         If err IsNot Nothing Then Throw New Exception(err.ToString())
     End Sub
+
+    ''' <summary>The next modal window is a form of type T that the action works on.</summary>
+    Public Sub OnShown(Of T As Form)(action As Action(Of T))
+        Answers.Enqueue(New Action(Of Form)(Sub(f) action(CType(f, T))))
+    End Sub
+
+    Private ReadOnly Handled As New List(Of Form)
+    Private ReadOnly Acting As New List(Of Form)
 
     Private Sub AnswerModal(sender As Object, e As EventArgs)
         Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
         If f Is Nothing Then Return
-        Dim tmr As System.Windows.Forms.Timer = sender
-        tmr.Stop()
+        If Handled.Contains(f) Then
+            ' left open by its answer: closed, so that no test waits for it
+            If Not Acting.Contains(f) Then f.DialogResult = DialogResult.Cancel
+            Return
+        End If
+        Handled.Add(f)
         Dim text As Object = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
         Messages.Add(If(text, f.Text))
         Dim answer As Object = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Cancel)
@@ -62,9 +76,16 @@ Public Module UI
         ElseIf TypeOf answer Is DialogResult Then
             f.DialogResult = answer
         Else
+            ' a timer of its own answers the windows that the action opens: a timer does not tick
+            ' again while its own Tick runs
+            Dim nested As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler nested.Tick, AddressOf AnswerModal
+            nested.Start()
+            Acting.Add(f)
             CType(answer, Action(Of Form))(f)
+            Acting.Remove(f)
+            nested.Dispose()
         End If
-        tmr.Start()
     End Sub
 
     Private Function AllControls(c As Control) As IEnumerable(Of Control)
@@ -78,7 +99,8 @@ Public Module UI
         Try
             Return m.Invoke(target, args)
         Catch ex As TargetInvocationException
-            Throw ex.InnerException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Throw
         End Try
     End Function
 
@@ -132,6 +154,34 @@ Public Module UI
         f.Show()
         Application.DoEvents()
         Return f
+    End Function
+
+    ''' <summary>Makes the row of the subject with this last name the current one.</summary>
+    Public Sub SelectSubject(f As frmMain, lastName As String)
+        f.dgvAllSubjects.CurrentCell = f.dgvAllSubjects.Item(1, Array.IndexOf(Column(f, "Last Name"), lastName))
+    End Sub
+
+    ''' <summary>
+    ''' Puts a script named explorer first on PATH that runs stubs/explorer and keeps what it prints;
+    ''' returns the file that it is kept in.
+    ''' </summary>
+    Public Function Explorer() As String
+        Dim stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+        Dim log As String = Path.Combine(TempDir, "explorer.log")
+        Dim bin As String = Directory.CreateDirectory(Path.Combine(TempDir, "bin")).FullName
+        File.WriteAllText(Path.Combine(bin, "explorer"), "#!/bin/sh" & vbLf & """" & stubs & "/explorer"" ""$@"" >> """ & log & """" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(bin, "explorer")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Return log
+    End Function
+
+    ''' <summary>The lines that stubs/explorer printed, once it has printed the expected count.</summary>
+    Public Function Opened(log As String, count As Integer) As String()
+        For i = 1 To 50
+            If File.Exists(log) AndAlso File.ReadAllLines(log).Length >= count Then Exit For
+            Thread.Sleep(100)
+        Next
+        Return File.ReadAllLines(log)
     End Function
 
     Public Function OptionsFile() As String
