@@ -206,6 +206,17 @@ Partial Public Class frmMain
         myDBComm.CommandText = "INSERT INTO version (major, minor, build, revision, description) VALUES (" & My.Application.Info.Version.Major.ToString & ", " & My.Application.Info.Version.Minor.ToString & ", 0, 0, 'required')"
         myDBComm.ExecuteNonQuery()
 
+        ' The folder paths that RefreshData reads and Save paths updates; the update folder gets its
+        ' default.
+        Me.txtUpdatePath.Text = "\\fileserver.example\Fileserver\EAP\Projects\LabEquip\Software\Subjects"
+        For Each szKey As String In {"dirmainexperiments", "dirmainexperimentsid", "dirupdatesoftware"}
+            myDBComm.CommandText = "INSERT INTO preferences (key, value) VALUES (@key, @value)"
+            myDBComm.Parameters.Clear()
+            myDBComm.Parameters.AddWithValue("@key", szKey)
+            myDBComm.Parameters.AddWithValue("@value", If(szKey = "dirupdatesoftware", Me.txtUpdatePath.Text, ""))
+            myDBComm.ExecuteNonQuery()
+        Next
+
         myDBComm.Dispose()
         myDBConn.Close()
 
@@ -219,7 +230,6 @@ Partial Public Class frmMain
         Me.txtVerRequiredBuild.Text = 0
         Me.txtVerRequiredRevision.Text = 0
 
-        Me.txtUpdatePath.Text = "\\fileserver.example\Fileserver\EAP\Projects\LabEquip\Software\Subjects"
         ' update ui
         SetUIReady("")
     End Sub

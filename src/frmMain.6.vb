@@ -176,6 +176,7 @@ Partial Public Class frmMain
                 ' it is placed into the SQL text.
                 objSQLcmd.CommandText = "SELECT * FROM hearingaids WHERE dbid = " & CInt(dgvHearingAids.Item(0, dgvHearingAids.CurrentRow.Index).Value)
                 objSQLtest = objSQLcmd.ExecuteReader
+                objSQLtest.Read()
 
                 With frmDevice
                     .lblDeviceID.Text = "PK: " & objSQLtest.Item(0).ToString
@@ -239,6 +240,7 @@ Partial Public Class frmMain
                 objSQLcmd = objSQLcon.CreateCommand()
                 objSQLcmd.CommandText = "SELECT * FROM implants WHERE dbid = " & CInt(dgvCochlearImplants.Item(0, dgvCochlearImplants.CurrentRow.Index).Value)
                 objSQLtest = objSQLcmd.ExecuteReader
+                objSQLtest.Read()
 
                 With frmDevice
                     .lblDeviceID.Text = "PK: " & objSQLtest.Item(0).ToString
@@ -305,6 +307,7 @@ Partial Public Class frmMain
                 objSQLcmd = objSQLcon.CreateCommand()
                 objSQLcmd.CommandText = "SELECT * FROM processors WHERE dbid = " & CInt(dgvCIProcessors.Item(0, dgvCIProcessors.CurrentRow.Index).Value)
                 objSQLtest = objSQLcmd.ExecuteReader
+                objSQLtest.Read()
 
                 With frmDevice
                     .lblDeviceID.Text = "PK: " & objSQLtest.Item(0).ToString
