@@ -33,14 +33,14 @@ Partial Class frmSubject
 
     Friend WithEvents gbCI As System.Windows.Forms.GroupBox
     Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
-    Friend WithEvents dtpDeafL As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDeafL As DatePicker
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
     Friend WithEvents txtLOPL As System.Windows.Forms.TextBox
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents txtFOPL As System.Windows.Forms.TextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents dtpFOPL As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpFOPL As DatePicker
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label37 As System.Windows.Forms.Label
     Friend WithEvents Label38 As System.Windows.Forms.Label
@@ -55,11 +55,11 @@ Partial Class frmSubject
     Friend WithEvents gbHAL As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents dtpHAL As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpHAL As DatePicker
     Friend WithEvents Label34 As System.Windows.Forms.Label
     Friend WithEvents cmbHAL As System.Windows.Forms.ComboBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents dtpHAR As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpHAR As DatePicker
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents cmbHAR As System.Windows.Forms.ComboBox
     Friend WithEvents Label26 As System.Windows.Forms.Label

@@ -9,6 +9,42 @@ Partial Public Class frmSubject
         UpdateSubject()
     End Sub
     ''' <summary>
+    ''' The window comes back where it was closed, and shows the current age.
+    ''' </summary>
+    Private Sub frmSubject_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Options.grectAddSubject.Width > 0 Then
+            Me.SetBounds(Options.grectAddSubject.Left, Options.grectAddSubject.Top, Options.grectAddSubject.Width, Options.grectAddSubject.Height)
+        End If
+        UpdateAge()
+    End Sub
+    Private Sub frmSubject_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.S
+                ' Save Subject & Close, with the OK button that is shown
+                If e.Control Then
+                    If btnAddSubject.Visible Then btnAddSubject.PerformClick() Else btnUpdateSubject.PerformClick()
+                End If
+            Case Keys.F12
+                ' Administrator Mode on/off; its handler re-applies the admin controls of both windows
+                frmMain.ckbAdminMode.Checked = Not frmMain.ckbAdminMode.Checked
+        End Select
+    End Sub
+    ''' <summary>
+    ''' Choosing the hearing type gives a new subject the next free ID of that type, enables OK and
+    ''' the groups that the type uses.
+    ''' </summary>
+    Private Sub rdbHearing_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbHearingNH.CheckedChanged, rdbHearingCI.CheckedChanged, rdbHearingHI.CheckedChanged
+        Dim rdb As RadioButton = sender
+        If Not rdb.Checked Then Exit Sub
+        Dim szType As String = Strings.Right(rdb.Name, 2)
+        If Strings.Left(txtID.Text, 2) <> szType Then txtID.Text = szType & TStr(frmMain.GetNextFreeId(szType))
+        btnAddSubject.Enabled = True
+        txtHearingTypeReminder.Text = ""
+        gbHA.Enabled = (szType <> "NH")
+        gbCI.Enabled = (szType = "CI")
+        gbEtiology.Enabled = (szType <> "NH")
+    End Sub
+    ''' <summary>
     ''' Stores the form as a new subject: the row is inserted with valid 1 and today's creation date,
     ''' then UpdateSubject writes all columns into it, closes the form and refreshes the main window.
     ''' </summary>

@@ -7,17 +7,17 @@ Partial Class frmSubject
     Friend WithEvents cmbCPR As System.Windows.Forms.ComboBox
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents txtLOPR As System.Windows.Forms.TextBox
-    Friend WithEvents dtpLOPR As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpLOPR As DatePicker
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents txtFOPR As System.Windows.Forms.TextBox
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents dtpFOPR As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpFOPR As DatePicker
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents dtpDeafR As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDeafR As DatePicker
     Friend WithEvents SplitContainer5 As System.Windows.Forms.SplitContainer
-    Friend WithEvents dtpLastAgra As System.Windows.Forms.DateTimePicker
-    Friend WithEvents dtpLOPL As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpLastAgra As DatePicker
+    Friend WithEvents dtpLOPL As DatePicker
     Friend WithEvents ckbUnknownBirthday As System.Windows.Forms.CheckBox
     Friend WithEvents ckbUnknownHAL As System.Windows.Forms.CheckBox
     Friend WithEvents ckbUnknownHAR As System.Windows.Forms.CheckBox

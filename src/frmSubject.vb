@@ -22,7 +22,7 @@ Partial Public Class frmSubject
     ''' date therefore cannot be represented by this control alone and has to be kept track of apart
     ''' from it.
     ''' </summary>
-    Friend WithEvents dtpBirthday As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpBirthday As DatePicker
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents txtFirstName As System.Windows.Forms.TextBox
     Friend WithEvents txtLastName As System.Windows.Forms.TextBox
@@ -119,7 +119,7 @@ Partial Public Class frmSubject
     ''' is set from code.
     ''' </summary>
     Friend WithEvents txtHearingTypeReminder As System.Windows.Forms.Label
-    Friend WithEvents dtpRec1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpRec1 As DatePicker
     Friend WithEvents ckbBilderbuch As System.Windows.Forms.CheckBox
     ''' <summary>
     ''' These five exclude each other only while they share one parent container. A sixth radio

@@ -1,0 +1,91 @@
+Imports Subjects
+
+Public Class SubjectWindowTests
+
+    <Fact>
+    Public Sub AddSubjectStoresTheFormWithTheNextFreeIdOfItsHearingType()
+        RunUI(Sub()
+                  Dim db = NewDatabase()
+                  Dim f = Start(db, "Show NH=-1", "Show CI=-1", "Show HI=-1", "Show Inactive=-1")
+                  OnShown(Of frmSubject)(Sub(s)
+                                             s.txtLastName.Text = "Moe"
+                                             s.txtFirstName.Text = "Max"
+                                             s.btnAddSubject.PerformClick()
+                                             Assert.True(s.Visible)
+                                             s.rdbHearingCI.Checked = True
+                                             Assert.Equal("CI3", s.txtID.Text)
+                                             s.btnAddSubject.PerformClick()
+                                         End Sub)
+                  Invoke(f, "btnAddSubject_Click")
+                  Assert.Equal("CI3 " & Format(Today, "yyyy-MM-dd"), Sql(db, "SELECT type || typeid || ' ' || createddate FROM subjects WHERE lastname = 'Moe'"))
+                  Assert.Contains("Moe", Column(f, "Last Name"))
+
+                  ' the same name again: asked first, and No adds nothing
+                  OnShown(Of frmSubject)(Sub(s)
+                                             s.rdbHearingNH.Checked = True
+                                             s.txtLastName.Text = "Moe"
+                                             s.txtFirstName.Text = "Max"
+                                             s.btnAddSubject.PerformClick()
+                                             Assert.True(s.Visible)
+                                         End Sub)
+                  Answers.Enqueue(DialogResult.No)
+                  Invoke(f, "btnAddSubject_Click")
+                  Assert.Equal(1L, Sql(db, "SELECT COUNT(*) FROM subjects WHERE lastname = 'Moe'"))
+                  Assert.StartsWith("A subject named Max Moe is already stored.", Messages(2))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditSubjectSavesWithCtrlSKeepsTheIdAndRewritesTheMatlabFile()
+        RunUI(Sub()
+                  Dim db = NewDatabase()
+                  Dim f = Start(db, "Show NH=-1", "Show CI=-1", "Show HI=-1")
+                  SelectSubject(f, "Smith")
+                  OnShown(Of frmSubject)(Sub(s)
+                                             Assert.Equal("NH1", s.txtID.Text)
+                                             s.TabControl1.SelectedTab = s.TabPage6
+                                             Assert.False(s.gbConfidentalComments.Visible)
+                                             Invoke(s, "frmSubject_KeyDown", s, New KeyEventArgs(Keys.F12))
+                                             Assert.True(s.gbConfidentalComments.Visible)
+                                             s.txtCity.Text = "Salzburg"
+                                             Invoke(s, "frmSubject_KeyDown", s, New KeyEventArgs(Keys.Control Or Keys.S))
+                                             Assert.False(s.Visible)
+                                         End Sub)
+                  Invoke(f, "btnEditSubject_Click")
+                  Assert.Equal("Salzburg", Column(f, "City")(Array.IndexOf(Column(f, "Last Name"), "Smith")))
+                  Assert.Equal("NH1", Sql(db, "SELECT type || typeid FROM subjects WHERE lastname = 'Smith'"))
+                  Assert.Contains("subjects(4).lastname = 'Smith';", File.ReadAllText(Path.Combine(TempDir, "Subjects_Data.m")))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HearingTypeGivesTheNextFreeIdAndEnablesItsGroups()
+        RunUI(Sub()
+                  Dim f = Start(NewDatabase())
+                  OnShown(Of frmSubject)(Sub(s)
+                                             Assert.False(s.btnAddSubject.Enabled)
+                                             s.rdbHearingNH.Checked = True
+                                             Assert.Equal("NH2 False False False", String.Join(" ", s.txtID.Text, s.gbHA.Enabled, s.gbCI.Enabled, s.gbEtiology.Enabled))
+                                             s.rdbHearingHI.Checked = True
+                                             Assert.Equal("HI2 True False True", String.Join(" ", s.txtID.Text, s.gbHA.Enabled, s.gbCI.Enabled, s.gbEtiology.Enabled))
+                                             s.rdbHearingCI.Checked = True
+                                             Assert.Equal("CI3 True True True", String.Join(" ", s.txtID.Text, s.gbHA.Enabled, s.gbCI.Enabled, s.gbEtiology.Enabled))
+                                             Assert.True(s.btnAddSubject.Enabled)
+                                             Assert.Equal("", s.txtHearingTypeReminder.Text)
+                                             s.SetBounds(120, 80, 900, 650)
+                                             s.Close()
+                                         End Sub)
+                  Invoke(f, "btnAddSubject_Click")
+
+                  ' an edited subject keeps its ID, and the window comes back where it was closed
+                  SelectSubject(f, "Poe")
+                  OnShown(Of frmSubject)(Sub(s)
+                                             Assert.Equal("CI2", s.txtID.Text)
+                                             Assert.True(s.rdbHearingCI.Checked)
+                                             Assert.Equal(New Drawing.Rectangle(120, 80, 900, 650), s.Bounds)
+                                         End Sub)
+                  Invoke(f, "btnEditSubject_Click")
+              End Sub)
+    End Sub
+
+End Class
