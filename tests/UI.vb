@@ -131,7 +131,7 @@ Public Module UI
             "INSERT INTO subjects (type, typeid, lastname, firstname, birthday, city, emailadress, hal, har, currentimplantl, currentimplantr, valid, status, gender, phoneticsid, phoneticsflags, education2, matlabparameters) VALUES " &
             "('NH', 1, 'Smith', 'John', '1980-05-01', 'Vienna', 'john@example.org', 1, 1, 1, 1, 1, 'active', 1, '', 0, 0, 'age;44'), " &
             "('CI', 1, 'Doe', 'Jane', '1975-02-03', 'Graz', 'jane@example.org', 1, 1, 3, 3, 1, 'active,nonewsletter', 2, 'p438', 0, 0, ''), " &
-            "('CI', 2, 'Poe', 'Anna', '1990-07-08', 'Graz', '', 1, 1, 2, 1, 1, 'active', 2, '', 0, 0, ''), " &
+            "('CI', 2, 'Poe', 'Anna', '1990-07-08', 'Graz', '', 1, 1, 3, 1, 1, 'active', 2, '', 0, 0, ''), " &
             "('HI', 1, 'Roe', 'Rick', '1900-01-01', 'Linz', '', 2, 2, 1, 1, 1, 'inactive', 1, '', 0, 0, '')")
         Return db
     End Function
