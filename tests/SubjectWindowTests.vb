@@ -88,4 +88,27 @@ Public Class SubjectWindowTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub UnknownDatesAndTheFirstOperationFillingTheLastOne()
+        RunUI(Sub()
+                  Dim db = NewDatabase()
+                  Dim f = Start(db, "Show CI=-1")
+                  SelectSubject(f, "Poe")
+                  OnShown(Of frmSubject)(Sub(s)
+                                             s.TabControl1.SelectedTab = s.TabPage3
+                                             s.ckbUnknownDeL.Checked = True
+                                             Assert.Equal(New Date(1900, 1, 1), s.dtpDeafL.Value)
+                                             Assert.False(s.dtpDeafL.Enabled)
+                                             s.ckbUnknownLOL.Checked = True
+                                             Invoke(s, "dtpFOPL_GotFocus")
+                                             s.dtpFOPL.Value = #3/4/2015#
+                                             Invoke(s, "dtpFOPL_LostFocus")
+                                             Assert.Equal(#3/4/2015#, s.dtpLOPL.Value)
+                                             s.btnUpdateSubject.PerformClick()
+                                         End Sub)
+                  Invoke(f, "btnEditSubject_Click")
+                  Assert.Equal("1900-01-01 2015-03-04 2015-03-04", Sql(db, "SELECT deafldate || ' ' || firstopldate || ' ' || lastopldate FROM subjects WHERE lastname = 'Poe'"))
+              End Sub)
+    End Sub
+
 End Class
