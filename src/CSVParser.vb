@@ -78,7 +78,7 @@ Public Class CSVParser
                 szFields.Add(QuoteField(col.HeaderText))
             End If
         Next
-        Dim szText As String = String.Join(gszSeparator, szFields) & vbCrLf
+        Dim szLines As New List(Of String) From {String.Join(gszSeparator, szFields)}
 
         For Each row As DataGridViewRow In dgv.Rows
             If Not Progress(frmProg, row.Index, dgv.RowCount) Then Return "Export cancelled."
@@ -86,11 +86,11 @@ Public Class CSVParser
             For Each col As DataGridViewColumn In lCols
                 szFields.Add(QuoteField(If(row.Cells(col.Index).Value, "").ToString))
             Next
-            szText &= String.Join(gszSeparator, szFields) & vbCrLf
+            szLines.Add(String.Join(gszSeparator, szFields))
         Next
 
         Try
-            File.WriteAllText(szFileName, szText, System.Text.Encoding.UTF8)
+            File.WriteAllText(szFileName, String.Join(vbCrLf, szLines) & vbCrLf, System.Text.Encoding.UTF8)
         Catch ex As Exception
             Return "Error when writing file " & szFileName & ":" & vbCrLf & ex.Message
         End Try
@@ -107,7 +107,7 @@ Public Class CSVParser
     ''' that field.
     ''' </summary>
     Public Function WriteM(ByVal szFileName As String, ByVal frmProg As frmProgress) As String
-        Dim szText As String = "% Subjects structure of " & frmMain.DbFile & ", created " & Format(Now, "yyyy-MM-dd HH:mm") & vbCrLf & "subjects = struct([]);" & vbCrLf
+        Dim szLines As New List(Of String) From {"% Subjects structure of " & frmMain.DbFile & ", created " & Format(Now, "yyyy-MM-dd HH:mm"), "subjects = struct([]);"}
         Dim tRows As New DataTable
         Try
             If Not File.Exists(frmMain.DbFile) Then Return "Database file not found: " & frmMain.DbFile
@@ -125,19 +125,19 @@ Public Class CSVParser
             If Not Progress(frmProg, k - 1, tRows.Rows.Count) Then Return "Export cancelled."
             Dim r As DataRow = tRows.Rows(k - 1)
             Dim szElement As String = "subjects(" & TStr(k) & ")."
-            szText &= szElement & "id = " & MString(r("type").ToString & r("typeid").ToString) & ";" & vbCrLf
-            szText &= szElement & "lastname = " & MString(r("lastname").ToString) & ";" & vbCrLf
-            szText &= szElement & "firstname = " & MString(r("firstname").ToString) & ";" & vbCrLf
-            szText &= szElement & "birthday = " & MString(r("birthday").ToString) & ";" & vbCrLf
-            szText &= szElement & "gender = " & MValue(r("gender").ToString) & ";" & vbCrLf
+            szLines.Add(szElement & "id = " & MString(r("type").ToString & r("typeid").ToString) & ";")
+            szLines.Add(szElement & "lastname = " & MString(r("lastname").ToString) & ";")
+            szLines.Add(szElement & "firstname = " & MString(r("firstname").ToString) & ";")
+            szLines.Add(szElement & "birthday = " & MString(r("birthday").ToString) & ";")
+            szLines.Add(szElement & "gender = " & MValue(r("gender").ToString) & ";")
             For Each szLine As String In Split(Replace(r("matlabparameters").ToString, vbCr, ""), vbLf)
                 Dim i As Integer = InStr(szLine, ";")
-                If i > 1 Then szText &= szElement & Trim(Strings.Left(szLine, i - 1)) & " = " & MValue(Trim(Mid(szLine, i + 1))) & ";" & vbCrLf
+                If i > 1 Then szLines.Add(szElement & Trim(Strings.Left(szLine, i - 1)) & " = " & MValue(Trim(Mid(szLine, i + 1))) & ";")
             Next
         Next
 
         Try
-            File.WriteAllText(szFileName, szText)
+            File.WriteAllText(szFileName, String.Join(vbCrLf, szLines) & vbCrLf)
         Catch ex As Exception
             Return "Error when writing file " & szFileName & ":" & vbCrLf & ex.Message
         End Try
