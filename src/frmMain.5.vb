@@ -387,7 +387,7 @@ Partial Public Class frmMain
                 "Deaf R Since", "Surgery R (First)", "Surgery Comment R (First)", "Surgery R (Last)", "Surgery Comment R (Last)", "Implant R (First)", "Implant R (Current)", "Processor R (First)", "Processor R (Current)", "Hearing Etiology"
                 frmSubject.TabControl1.SelectTab(2)
 
-            Case "Audiogram Date", "Audiogram L", "Audiogram R", "Impairments", "Ext. Studies", "Studies at ARI", "Matlab Parameters"
+            Case "Audiogram Date", "Audiogram L", "Audiogram R", "Impairments", "Ext. Studies", "Studies at CALMEVIA", "Matlab Parameters"
                 frmSubject.TabControl1.SelectTab(3)
 
             Case "Phonetics ID", "Education", "Education Comments", "Phonetics Records (Date)", "Phonetics Records (Age)", "Smoker", "Phonetics Sessions", "Phonetics Additional Sessions", "Phonetics Comments", "Relatives", "Language/Dialect", "Phonetics Project"

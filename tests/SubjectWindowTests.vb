@@ -39,10 +39,12 @@ Public Class SubjectWindowTests
     Public Sub EditSubjectSavesWithCtrlSKeepsTheIdAndRewritesTheMatlabFile()
         RunUI(Sub()
                   Dim db = NewDatabase()
-                  Dim f = Start(db, "Show NH=-1", "Show CI=-1", "Show HI=-1")
+                  Dim f = Start(db, "Show NH=-1", "Show CI=-1", "Show HI=-1", "Hide Empty Columns=0")
                   SelectSubject(f, "Smith")
+                  f.dgvAllSubjects.CurrentCell = f.dgvAllSubjects.Item("Studies at CALMEVIA", f.dgvAllSubjects.CurrentRow.Index)
                   OnShown(Of frmSubject)(Sub(s)
                                              Assert.Equal("NH1", s.txtID.Text)
+                                             Assert.Equal(3, s.TabControl1.SelectedIndex)
                                              s.TabControl1.SelectedTab = s.TabPage6
                                              Assert.False(s.gbConfidentalComments.Visible)
                                              Invoke(s, "frmSubject_KeyDown", s, New KeyEventArgs(Keys.F12))
