@@ -119,7 +119,7 @@ Module Options
         WriteLine("Auto Search Timer", TStr(CDbl(frmMain.AutoSearchTimer.Value)))
         WriteLine("Remember Search", TStr(CInt(frmMain.ckbRememberSearch.Checked)))
         If frmMain.ckbRememberSearch.Checked Then
-            WriteLine("Search String", Replace$(frmMain.txtSearch.Text, vbCrLf, vbTab))
+            WriteLine("Search String", Replace$(Replace$(frmMain.txtSearch.Text, vbCrLf, vbTab), vbLf, vbTab))
         End If
         WriteLine("Include Headers", TStr(CInt(frmMain.ckbIncludeHeadersInClipboard.Checked)))
         WriteLine("CSV Separator", frmMain.txtCSVSeparator.Text)

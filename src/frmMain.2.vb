@@ -60,6 +60,7 @@ Partial Public Class frmMain
                 .ColumnCount = 72
                 .RowHeadersWidth = 21
                 .Font = New Font(.Font.FontFamily, gsFontSize)
+                .DefaultCellStyle.Font = .Font
                 txtSearch.Font = New Font(txtSearch.Font.FontFamily, Math.Max(gsFontSize, 10.0F), FontStyle.Bold)
                 i = 0
                 .Columns(i).HeaderText = "PK"
@@ -829,7 +830,7 @@ Partial Public Class frmMain
                             ' Cross check if anywhere in subject-array is the current key...
                             If txtSearch.Text <> "" And bSubjectFilteredFromTextSearchBox = False Then
                                 bSubjectFilteredFromTextSearchBox = True
-                                Dim searchWords As String() = Split(Replace(txtSearch.Text, vbNewLine, " "), " ")
+                                Dim searchWords As String() = Split(Replace(Replace(txtSearch.Text, vbNewLine, " "), vbLf, " "), " ")
 
                                 Dim mySearchFoundCounter As Integer = 0
                                 For j = 0 To searchWords.Length - 1

@@ -60,7 +60,7 @@ Partial Public Class frmMain
             Else
                 Try
                     'Copy database file with new file name to destination
-                    My.Computer.FileSystem.CopyFile(Me.DbFile, myFileDialog.FileName)
+                    My.Computer.FileSystem.CopyFile(Me.DbFile, myFileDialog.FileName, True)
                 Catch
                     MsgBox("Error when exporting database to: " & sPath, MsgBoxStyle.Critical, "Export Database")
                 End Try
@@ -151,6 +151,12 @@ Partial Public Class frmMain
 
                 If e.Control = True Then
                     ShowInExplorer(False)
+                End If
+
+            Case Keys.C
+
+                If e.Control = True Then
+                    CopyToClipboardToolStripMenuItem1_Click(sender, e)
                 End If
 
             Case Keys.Add

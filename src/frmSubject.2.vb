@@ -27,6 +27,12 @@ Partial Public Class frmSubject
             Case Keys.F12
                 ' Administrator Mode on/off; its handler re-applies the admin controls of both windows
                 frmMain.ckbAdminMode.Checked = Not frmMain.ckbAdminMode.Checked
+                ' a new subject keeps the hearing type choice that Add New Subject gives it
+                If btnAddSubject.Visible Then
+                    rdbHearingNH.Enabled = True
+                    rdbHearingCI.Enabled = True
+                    rdbHearingHI.Enabled = True
+                End If
         End Select
     End Sub
     ''' <summary>

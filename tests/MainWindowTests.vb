@@ -21,7 +21,7 @@ Public Class MainWindowTests
                   Assert.Equal("Graz" & vbCrLf & "Jane", f.txtSearch.Text)
                   Assert.Equal({"Doe"}, Column(f, "Last Name"))
                   f.ckbShowHI.Checked = True
-                  f.txtSearch.Text = "Linz" & vbCrLf & "Rick"
+                  f.txtSearch.Text = "Linz" & vbLf & "Rick"
                   f.Close()
                   Assert.Contains("Search String=Linz" & vbTab & "Rick", File.ReadAllLines(OptionsFile()))
 
@@ -36,7 +36,7 @@ Public Class MainWindowTests
     Public Sub SearchListsTheSubjectsThatMatchEveryWordAndEscClearsIt()
         RunUI(Sub()
                   Dim f = Start(NewDatabase(), "Show NH=-1", "Show CI=-1", "Show HI=-1", "Show Inactive=0")
-                  f.txtSearch.Text = "graz jane"
+                  f.txtSearch.Text = "graz" & vbLf & "jane"
                   Invoke(f, "btnSearch_Click")
                   Assert.Equal({"Doe"}, Column(f, "Last Name"))
                   Invoke(f, "txtSearch_KeyDown", f.txtSearch, New KeyEventArgs(Keys.Escape))
@@ -150,7 +150,7 @@ Public Class MainWindowTests
                   Invoke(f, "CopyToClipboardToolStripMenuItem1_Click")
                   Assert.Equal({"Last Name", "Smith"}, ClipboardLines())
                   f.ckbIncludeHeadersInClipboard.Checked = False
-                  Invoke(f, "CopyToClipboardToolStripMenuItem1_Click")
+                  Invoke(f, "dgvAllSubjects_KeyDown", f.dgvAllSubjects, New KeyEventArgs(Keys.Control Or Keys.C))
                   Assert.Equal({"Smith"}, ClipboardLines())
               End Sub)
     End Sub
@@ -166,6 +166,7 @@ Public Class MainWindowTests
                   Dim size = f.dgvAllSubjects.Font.Size
                   Invoke(f, "btnFontPlus_Click")
                   Assert.Equal(size + 0.75F, f.dgvAllSubjects.Font.Size)
+                  Assert.Equal(size + 0.75F, f.dgvAllSubjects.DefaultCellStyle.Font.Size)
                   Invoke(f, "dgvAllSubjects_KeyDown", f.dgvAllSubjects, New KeyEventArgs(Keys.Control Or Keys.Add))
                   Assert.Equal(size + 1.5F, f.dgvAllSubjects.Font.Size)
                   Invoke(f, "btnFontMinus_Click")

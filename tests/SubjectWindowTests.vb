@@ -12,6 +12,9 @@ Public Class SubjectWindowTests
                                              s.txtFirstName.Text = "Max"
                                              s.btnAddSubject.PerformClick()
                                              Assert.True(s.Visible)
+                                             Invoke(s, "frmSubject_KeyDown", s, New KeyEventArgs(Keys.F12))
+                                             Invoke(s, "frmSubject_KeyDown", s, New KeyEventArgs(Keys.F12))
+                                             Assert.True(s.rdbHearingCI.Enabled)
                                              s.rdbHearingCI.Checked = True
                                              Assert.Equal("CI3", s.txtID.Text)
                                              s.btnAddSubject.PerformClick()

@@ -69,20 +69,22 @@ Public Module UI
         Dim text As Object = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
         Messages.Add(If(text, f.Text))
         Dim answer As Object = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Cancel)
-        If TypeOf answer Is String Then
-            Dim box As Control = AllControls(f).First(Function(c) TypeOf c Is ComboBox AndAlso c.Enabled AndAlso c.Visible AndAlso Not CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDownList)
-            box.Text = answer
-            CType(AllControls(f).First(Function(c) TypeOf c Is Button AndAlso (c.Text.Contains("Save") OrElse c.Text.Contains("Open"))), Button).PerformClick()
-        ElseIf TypeOf answer Is DialogResult Then
+        If TypeOf answer Is DialogResult Then
             f.DialogResult = answer
         Else
-            ' a timer of its own answers the windows that the action opens: a timer does not tick
-            ' again while its own Tick runs
+            ' a timer of its own answers the windows that the answer opens (a file dialog's overwrite
+            ' question too): a timer does not tick again while its own Tick runs
             Dim nested As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler nested.Tick, AddressOf AnswerModal
             nested.Start()
             Acting.Add(f)
-            CType(answer, Action(Of Form))(f)
+            If TypeOf answer Is String Then
+                Dim box As Control = AllControls(f).First(Function(c) TypeOf c Is ComboBox AndAlso c.Enabled AndAlso c.Visible AndAlso Not CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDownList)
+                box.Text = answer
+                CType(AllControls(f).First(Function(c) TypeOf c Is Button AndAlso (c.Text.Contains("Save") OrElse c.Text.Contains("Open"))), Button).PerformClick()
+            Else
+                CType(answer, Action(Of Form))(f)
+            End If
             Acting.Remove(f)
             nested.Dispose()
         End If
