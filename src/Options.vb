@@ -243,7 +243,12 @@ End Function
         szName = RTrim(szName)
         szValue = LTrim(szValue)
 
-        GetParameter(szName, szValue)
+        ' A value that its setting cannot take, such as a list index out of range, is skipped, so
+        ' the rest of the file is still read and the file is closed.
+        Try
+            GetParameter(szName, szValue)
+        Catch
+        End Try
 
     End Sub
 

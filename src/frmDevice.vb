@@ -32,6 +32,7 @@ Public Class frmDevice
             szType = "processors"
         Else
             ' With no type chosen, nothing is written.
+            myConnection.Close()
             Exit Sub
         End If
 
@@ -77,8 +78,7 @@ Public Class frmDevice
     End Sub
 
     Private Sub rbAddHearingAid_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbAddHearingAid.CheckedChanged
-        ' numSortID only accepts 1 to 99, so a result above 99 makes this assignment throw. Any
-        ' SortID typed before the type switch is overwritten.
+        ' Any SortID typed before the type switch is overwritten.
         numSortID.Value = GetNextFreeDeviceId("hearingaids")
     End Sub
 
@@ -93,7 +93,8 @@ Public Class frmDevice
 
     ''' <summary>
     ''' Returns the lowest sortid, counting from 1, that no row of the given table uses, so gaps are
-    ''' filled first. With 1, 2 and 4 taken it returns 3; an empty table gives 1.
+    ''' filled first. With 1, 2 and 4 taken it returns 3; an empty table gives 1. With 1 to 99 all
+    ''' taken it returns 99, the highest that numSortID accepts.
     ''' </summary>
     Private Function GetNextFreeDeviceId(szType As String) As Integer
 
@@ -130,7 +131,10 @@ Public Class frmDevice
 
         End While
 
-        Return i
+        myCmd.Dispose()
+        myConnection.Close()
+
+        Return Math.Min(i, CInt(numSortID.Maximum))
 
     End Function
 
@@ -153,6 +157,7 @@ Public Class frmDevice
         ElseIf rbAddCIProcessor.Checked Then
             szType = "processors"
         Else
+            myConnection.Close()
             Exit Sub
         End If
 

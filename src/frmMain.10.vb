@@ -34,15 +34,13 @@ Partial Public Class frmMain
         Dim strDocPath As String
         If Strings.Right(My.Application.Info.DirectoryPath, Len("\bin")) = "\bin" Then
             ' For Debug/Release
-            strDocPath = Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin"))
+            strDocPath = Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\bin")) & "\doc"
 
         ElseIf Strings.Right(My.Application.Info.DirectoryPath, Len("\obj")) = "\obj" Then
             ' For Installer
-            strDocPath = Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj"))
+            strDocPath = Strings.Left(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - Len("\obj")) & "\doc"
 
         Else
-            ' Only this branch adds "\doc"; the two branches above look for history.txt directly
-            ' in the stripped folder.
             strDocPath = My.Application.Info.DirectoryPath & "\doc"
         End If
 

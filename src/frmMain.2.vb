@@ -779,6 +779,7 @@ Partial Public Class frmMain
             End If
 
             If sConditionType = vbNullString Then
+                dgvAllSubjects.ScrollBars = ScrollBars.Both
                 con.Close()
                 Return ""
             End If
@@ -1132,6 +1133,8 @@ Partial Public Class frmMain
             dgvAllSubjects.ScrollBars = ScrollBars.Both
         End If
 
+        sql.Dispose()
+        con.Close()
         Dim stopTime As DateTime = Now
         Dim elapsedTime As TimeSpan = stopTime.Subtract(watch)
         Console.WriteLine("# Refresh Data Time: " & elapsedTime.TotalSeconds.ToString("0.000") & " s")

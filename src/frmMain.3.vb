@@ -442,6 +442,8 @@ Partial Public Class frmMain
         'Allow in admin mode that record dates are editable
         If (ckbAdminMode.Checked) Then
             frmSubject.txtRecordsDates.ReadOnly = False
+        Else
+            frmSubject.txtRecordsDates.ReadOnly = True
         End If
 
         frmSubject.lblPhFlags.Visible = ckbAdminMode.Checked

@@ -421,7 +421,7 @@ Partial Public Class frmMain
                         iCol += 1
                         ' Gender column: 1 means male, 2 means female, and anything else shows
                         ' N/A.
-                        Select Case SQLiteDataReader(iCol).ToString()
+                        Select Case Val(SQLiteDataReader(iCol).ToString())
                             Case 1
                                 .rdbGenMa.Checked = True
                             Case 2
@@ -445,19 +445,19 @@ Partial Public Class frmMain
 
                         iCol += 1
                         ' Read the phonetics flag that contains the Matlab experiments
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 1) = 1 Then .ckbNachsprechen.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 2) = 2 Then .ckbLEberhard.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 4) = 4 Then .ckbLUnfaelle.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 8) = 8 Then .ckbLNordwind.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 16) = 16 Then .ckbLGeisterfahrer.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 32) = 32 Then .ckbLPV.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 256) = 256 Then .ckbSpontansprache.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 512) = 512 Then .ckbBilderbuch.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 64) = 64 Then .ckbEGG.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 128) = 128 Then .ckbNorthwind.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 1024) = 1024 Then .ckbBerlin.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 2048) = 2048 Then .ckbKarawane.Checked = True
-                        If (CLng(SQLiteDataReader(iCol).ToString()) And 4096) = 4096 Then .ckbA.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 1) = 1 Then .ckbNachsprechen.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 2) = 2 Then .ckbLEberhard.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 4) = 4 Then .ckbLUnfaelle.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 8) = 8 Then .ckbLNordwind.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 16) = 16 Then .ckbLGeisterfahrer.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 32) = 32 Then .ckbLPV.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 256) = 256 Then .ckbSpontansprache.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 512) = 512 Then .ckbBilderbuch.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 64) = 64 Then .ckbEGG.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 128) = 128 Then .ckbNorthwind.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 1024) = 1024 Then .ckbBerlin.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 2048) = 2048 Then .ckbKarawane.Checked = True
+                        If (CLng(Val(SQLiteDataReader(iCol).ToString())) And 4096) = 4096 Then .ckbA.Checked = True
                         ' The raw mask is shown as-is next to the boxes, including any bits above
                         ' 4096 that no box reflects.
                         frmSubject.lblPhFlags.Text = "Phonetics Flags: " & SQLiteDataReader(iCol).ToString()
@@ -473,7 +473,7 @@ Partial Public Class frmMain
                         iCol += 1
                         ' Education values are single powers of two and must match exactly. A
                         ' combined value such as 3 falls through to N/A.
-                        Select Case SQLiteDataReader(iCol).ToString()
+                        Select Case Val(SQLiteDataReader(iCol).ToString())
                             Case 1
                                 .rdbEdAcademic.Checked = True
                             Case 2

@@ -73,6 +73,8 @@ Partial Public Class frmMain
             ' subjects, and the function still returns "" so the caller carries on.
             MsgBox("Sorry, this device (" & szText & ") cannot be deleted! It is currently linked to " & TStr(lSQLTestCount) & " subject(s):" & vbCrLf & szText2, MsgBoxStyle.Exclamation, "Delete Device")
         End If
+        objSQLcmd.Dispose()
+        objSQLcon.Close()
         szResult = ""
         Return (szResult)
     End Function
@@ -439,6 +441,11 @@ Partial Public Class frmMain
 
         'Refresh screen
         szSQLcommand = RefreshData(True, -1)
+        If szSQLcommand <> "" Then
+            MsgBox(szSQLcommand, MsgBoxStyle.Critical, "SQL Error")
+            SetUIReady(szSQLcommand)
+            Exit Sub
+        End If
 
         'Duplicate this sub to edit the selected subject
         With frmSubject
@@ -654,9 +661,8 @@ fError:
         End If
         glRememberIndexColumn = dgvAllSubjects.CurrentCell.ColumnIndex
         glRememberIndexFirstRow = dgvAllSubjects.FirstDisplayedScrollingRowIndex
-        ' A row index of 0 is treated like the default, so the current cell's row is remembered
-        ' instead.
-        If lRow > 0 Then
+        ' With no row given (-1), the current cell's row is remembered.
+        If lRow >= 0 Then
             glRememberIndexRow = lRow
         Else
             glRememberIndexRow = dgvAllSubjects.CurrentCell.RowIndex
@@ -681,7 +687,7 @@ fError:
             End If
             ' The scroll position is only restored when the caller asks for it and the remembered
             ' first row still lies within the grid.
-            If (glRememberIndexFirstRow > .RowCount) Then Exit Sub
+            If (glRememberIndexFirstRow >= .RowCount) Then Exit Sub
             If bRecoverFirstRow Then .FirstDisplayedScrollingRowIndex = glRememberIndexFirstRow
         End With
     End Sub

@@ -180,7 +180,7 @@ Partial Public Class frmMain
 
                 If e.Control = True Then
 
-                    gsFontSize = Me.dgvAllSubjects.Font.Size - CSng(Val(0.75))
+                    gsFontSize = Math.Max(Me.dgvAllSubjects.Font.Size - CSng(Val(0.75)), 3.0F)
 
                     SetUIBusy()
 
@@ -214,7 +214,7 @@ Partial Public Class frmMain
             ' ExternalException.
             Clipboard.SetDataObject(dgv.GetClipboardContent())
         Catch ex As System.Runtime.InteropServices.ExternalException
-            MsgBox("Copy to clipboard error", MsgBoxStyle.Critical, ex.ToString)
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Copy to clipboard error")
         End Try
 
         dgv = Nothing

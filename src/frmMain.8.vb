@@ -51,7 +51,6 @@ Partial Public Class frmMain
         Try
             cmd.ExecuteNonQuery()
         Catch
-            con.Close()
             MsgBox("Error when setting database version (recommended version).")
         End Try
 
@@ -389,6 +388,7 @@ showerror:
             myRead = cmd.ExecuteReader
         Catch
             s = cmd.CommandText
+            lCon.Close()
             GoTo skipQuery
         End Try
 
@@ -397,6 +397,8 @@ showerror:
             gDirUpdateSoftware = myRead(0)
         End While
         myRead.Close()
+        cmd.Dispose()
+        lCon.Close()
 
         ' close files
         FileClose(1)
@@ -442,7 +444,7 @@ showerror:
                         sUpdateVersionChanges &= vbCrLf & ffile
                         iLinesLoaded += 1
                         If iLinesLoaded = 20 Then
-                            sUpdateVersionChanges &= vbCrLf & ffile & vbCrLf & "..."
+                            sUpdateVersionChanges &= vbCrLf & "..."
                             Exit Do
                         End If
                     End If
@@ -499,7 +501,7 @@ showerror:
             End If
 
             ' leave update if any error occured
-            If Len(ResearchMajorResult) = 0 Then
+            If Not IsNumeric(Split(sTempServerNumber, ".")(0)) Then
                 s = "Version number could not be established!"
                 GoTo skipQuery
             End If
@@ -766,12 +768,15 @@ skipQuery:
                 myds.Close()
             Catch
                 ' query was invalid for some reason
+                con.Close()
                 Return 0
             End Try
 
         End While
 
         ' if code reaches this point there must be a free ID
+        cmd.Dispose()
+        con.Close()
         Return iCount
 
     End Function

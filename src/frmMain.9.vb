@@ -210,6 +210,9 @@ Partial Public Class frmMain
 
         txtSQLCommands.Text = szSql
 
+        SqlCmd.Dispose()
+        SQLiteConnection.Close()
+
         Return ""
 
         'CSV -- Error MsgBox
@@ -731,7 +734,6 @@ ErrorCheck:
         Try
             SqlCmd.ExecuteNonQuery()
         Catch
-            SQLiteConnection.Close()
             MsgBox("Error when setting database update path.", MsgBoxStyle.Critical)
         End Try
 
@@ -743,7 +745,6 @@ ErrorCheck:
         Try
             SqlCmd.ExecuteNonQuery()
         Catch
-            SQLiteConnection.Close()
             MsgBox("Error when setting database update path.", MsgBoxStyle.Critical)
         End Try
 

@@ -103,6 +103,8 @@ Partial Public Class frmSubject
                 result = reader(0).ToString()
             End While
             reader.Close()
+            cmd.Dispose()
+            conn.Close()
             Return result
         End If
     End Function

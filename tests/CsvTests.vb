@@ -63,6 +63,7 @@ Public Class CsvTests
                   Dim today = Format(Date.Today, "yyyy-MM-dd")
                   Assert.Equal({"INSERT INTO subjects (type,typeid,""phoneticsid"", ""firstname"", ""lastname"", gender, ""city"", phoneticsflags, status, valid, createddate, modifieddate) VALUES ('NH', 2, 'p500', 'Eva', 'Berg', 2, 'Linz; Upper Austria', 65, 'active', 1,'" & today & "', '" & today & "');",
                                 "INSERT INTO subjects (type,typeid,""phoneticsid"", ""firstname"", ""lastname"", gender, status, valid, createddate, modifieddate) VALUES ('NH', 3, 'p501', 'Tom', 'Kahn', 1, 'active', 1,'" & today & "', '" & today & "');", ""}, f.txtSQLCommands.Lines)
+                  Assert.Equal(0, OpenHandles(db))
 
                   Answers.Enqueue(csv)
                   Invoke(f, "Button5_Click")

@@ -138,6 +138,11 @@ Public Class MainWindowTests
                   Invoke(f, "btnCIProcessorArrowDown_Click")
                   Assert.Equal({"N/A", "MED-EL", "Cochlear"}, f.dgvCIProcessors.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)))
                   Assert.Equal(2, f.dgvCIProcessors.CurrentRow.Index)
+
+                  ' with the sort ids 1 to 99 all taken, a new implant is offered 99
+                  Sql(db, "WITH RECURSIVE n(i) AS (SELECT 4 UNION ALL SELECT i + 1 FROM n WHERE i < 99) INSERT INTO implants (manufacturer, model, description, sortid) SELECT 'AB', 'HiRes', '', i FROM n")
+                  OnShown(Of frmDevice)(Sub(d) Assert.Equal(99D, d.numSortID.Value))
+                  Invoke(f, "btnAddCochlearImplant_Click")
               End Sub)
     End Sub
 

@@ -42,11 +42,14 @@ Public Class SubjectWindowTests
     Public Sub EditSubjectSavesWithCtrlSKeepsTheIdAndRewritesTheMatlabFile()
         RunUI(Sub()
                   Dim db = NewDatabase()
+                  ' empty gender, flags and education read as N/A and none, and the fields after them are filled
+                  Sql(db, "UPDATE subjects SET gender = NULL, phoneticsflags = NULL, education2 = NULL, explorerpostfix = 'lab' WHERE lastname = 'Smith'")
                   Dim f = Start(db, "Show NH=-1", "Show CI=-1", "Show HI=-1", "Hide Empty Columns=0")
                   SelectSubject(f, "Smith")
                   f.dgvAllSubjects.CurrentCell = f.dgvAllSubjects.Item("Studies at CALMEVIA", f.dgvAllSubjects.CurrentRow.Index)
                   OnShown(Of frmSubject)(Sub(s)
                                              Assert.Equal("NH1", s.txtID.Text)
+                                             Assert.Equal({True, True, "lab"}, {s.rdbGenNA.Checked, s.rdbEdNA.Checked, s.txtExplorerPostfix.Text})
                                              Assert.Equal(3, s.TabControl1.SelectedIndex)
                                              s.TabControl1.SelectedTab = s.TabPage6
                                              Assert.False(s.gbConfidentalComments.Visible)

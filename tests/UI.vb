@@ -186,6 +186,12 @@ Public Module UI
         Return File.ReadAllLines(log)
     End Function
 
+    ''' <summary>How many files this process holds open on the path, as /proc lists them.</summary>
+    Public Function OpenHandles(file As String) As Integer
+        Dim find As New ProcessStartInfo("find", "/proc/" & Process.GetCurrentProcess().Id & "/fd -lname " & file) With {.RedirectStandardOutput = True, .UseShellExecute = False}
+        Return Process.Start(find).StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
     Public Function OptionsFile() As String
         Return Path.Combine(TempDir, "Subjects", "subjects.ini")
     End Function
