@@ -1,9 +1,6 @@
 Imports System.Data.SQLite
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-    ' Other fields
 
     Private Sub btnSetDBVersions_Click(sender As Object, e As System.EventArgs) Handles btnDBVersionsSave.Click
 
@@ -337,16 +334,13 @@ showerror:
         Dim sMsgNotExisting As String
         Dim ffile As String
         Dim NewFile As String
-        Dim ResearchMajorResult As Integer
-        Dim ResearchMinorResult As Integer
-        Dim ResearchBuildResult As Integer
-        Dim Researchrevision As Integer
+        Dim iServerVersionPart As Integer
 
         Dim UpdatePossible As Boolean
         Dim sUpdateVersionNumber As String = ""
 
         Dim sTempServerNumber As String = ""
-        Dim sTempFoxPro As String
+        Dim sServerVersion As String
         Dim iPeriodPos As Integer
         Dim i As Integer
 
@@ -357,10 +351,7 @@ showerror:
         Dim lreader1 As System.IO.StreamReader
 
         UpdatePossible = False
-        ResearchMinorResult = 0
-        ResearchBuildResult = 0
-        ResearchMajorResult = 0
-        Researchrevision = 0
+        iServerVersionPart = 0
 
         ' set form busy
         SetUIBusy()
@@ -368,7 +359,7 @@ showerror:
 
         ' get path from temp directory and create filename
 
-        NewFile = System.IO.Path.GetTempPath.ToString & My.Application.Info.Title & "_history_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & ".txt"
+        NewFile = System.IO.Path.GetTempPath & My.Application.Info.Title & "_history_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & ".txt"
 
         ' check if database exists
         If Not My.Computer.FileSystem.FileExists(DbFile) Then
@@ -483,7 +474,7 @@ showerror:
             sTempServerNumber = sUpdateVersionNumber
         End If
 
-        sTempFoxPro = sTempServerNumber ' save SQL code of server file
+        sServerVersion = sTempServerNumber ' save version number of server file
         sMsgNotExisting = " /SILENT /LaunchApp=True"
 
         i = 0
@@ -494,10 +485,10 @@ showerror:
             ipos = InStr(sTempServerNumber, ".")
 
             If ipos <> 0 Then
-                ResearchMajorResult = Val(sTempServerNumber.Remove(ipos - 1))
+                iServerVersionPart = Val(sTempServerNumber.Remove(ipos - 1))
             Else
                 ' no period. copy complete value
-                ResearchMajorResult = Val(sTempServerNumber)
+                iServerVersionPart = Val(sTempServerNumber)
             End If
 
             ' leave update if any error occured
@@ -512,11 +503,11 @@ showerror:
             Select Case i
                 Case 0
                     ' MAJOR version number
-                    Console.WriteLine("Server Major: " & ResearchMajorResult)
-                    If ResearchMajorResult < My.Application.Info.Version.Major Then
+                    Console.WriteLine("Server Major: " & iServerVersionPart)
+                    If iServerVersionPart < My.Application.Info.Version.Major Then
                         ' this case cannot occur, update not possible
                         GoTo nextversion
-                    ElseIf ResearchMajorResult > My.Application.Info.Version.Major Then
+                    ElseIf iServerVersionPart > My.Application.Info.Version.Major Then
                         ' higher byte than required mentioned --> force update and activate message box
                         sMsgNotExisting = ""
                         UpdatePossible = True
@@ -524,33 +515,33 @@ showerror:
                     ' both bytes equal, continue checking
                 Case 1
                     ' MINOR version number
-                    Console.WriteLine("Server Minor: " & ResearchMajorResult)
-                    If ResearchMajorResult < My.Application.Info.Version.Minor Then
+                    Console.WriteLine("Server Minor: " & iServerVersionPart)
+                    If iServerVersionPart < My.Application.Info.Version.Minor Then
                         ' this case cannot occur, update not possible
                         GoTo nextversion
-                    ElseIf ResearchMajorResult > My.Application.Info.Version.Minor Then
+                    ElseIf iServerVersionPart > My.Application.Info.Version.Minor Then
                         ' higher byte than required mentioned --> force update
                         UpdatePossible = True
                     End If
                     ' both bytes equal, continue checking
                 Case 2
                     ' BUILD version number
-                    Console.WriteLine("Server Build: " & ResearchMajorResult)
-                    If ResearchMajorResult < My.Application.Info.Version.Build Then
+                    Console.WriteLine("Server Build: " & iServerVersionPart)
+                    If iServerVersionPart < My.Application.Info.Version.Build Then
                         ' this case cannot occur, update not possible
                         GoTo nextversion
-                    ElseIf ResearchMajorResult > My.Application.Info.Version.Build Then
+                    ElseIf iServerVersionPart > My.Application.Info.Version.Build Then
                         ' higher byte than required mentioned --> force update
                         UpdatePossible = True
                     End If
                     ' both bytes equal, continue checking
                 Case 3
                     ' REVISION version number
-                    Console.WriteLine("Server Revision: " & ResearchMajorResult)
-                    If ResearchMajorResult < My.Application.Info.Version.Revision Then
+                    Console.WriteLine("Server Revision: " & iServerVersionPart)
+                    If iServerVersionPart < My.Application.Info.Version.Revision Then
                         ' this case cannot occur, update not possible
                         GoTo nextversion
-                    ElseIf ResearchMajorResult > My.Application.Info.Version.Revision Then
+                    ElseIf iServerVersionPart > My.Application.Info.Version.Revision Then
                         ' higher byte than required mentioned --> force update
                         UpdatePossible = True
                     End If
@@ -602,7 +593,7 @@ nextversion:
                 Dim mycount As Integer = 0
 
                 Do
-                    j = sTempFoxPro.IndexOf(".", j + 1, StringComparison.CurrentCulture)
+                    j = sServerVersion.IndexOf(".", j + 1, StringComparison.CurrentCulture)
                     If j >= 0 Then
                         mycount += 1
                     End If
@@ -611,9 +602,9 @@ nextversion:
                 ' build name of setup file
                 Dim sFilename As String = ""
                 If mycount = 2 Then
-                    sFilename = My.Application.Info.Title & "_setup_" & sTempFoxPro & ".0.exe"
+                    sFilename = My.Application.Info.Title & "_setup_" & sServerVersion & ".0.exe"
                 ElseIf mycount = 3 Then
-                    sFilename = My.Application.Info.Title & "_setup_" & sTempFoxPro & ".exe"
+                    sFilename = My.Application.Info.Title & "_setup_" & sServerVersion & ".exe"
                 End If
 
                 Debug.Print(sFilename)

@@ -1,6 +1,5 @@
 Imports System.Data.SQLite
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Deletes one device from the table named by szType, but only if no subject row refers to it
@@ -11,7 +10,6 @@ Partial Public Class frmMain
     Private Function DeleteDevice(ByVal szPrimaryKey As String, ByVal szType As String, ByVal szText As String) As String
         Dim lSQLTestCount As Integer
         Dim szResult As String
-        Dim szSQLTestOutput As String
         Dim objSQLcmd As SQLiteCommand
         Dim objSQLcon As SQLiteConnection
         Dim objSQLtest As SQLiteDataReader
@@ -349,7 +347,6 @@ Partial Public Class frmMain
         Dim szTemp As String
         Dim szMailSubject As String
         Dim szMailEmailBCC As String
-        Dim szMailEmailAddress As String
         Dim dgvTemp As DataGridView
 
         szMailSubject = ""

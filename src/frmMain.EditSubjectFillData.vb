@@ -3,7 +3,6 @@ Imports System.Data.SQLite
 Imports Subjects.Options
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Fills frmSubject for the subject whose dbid equals lPrimaryKey. The combo boxes are filled

@@ -5,10 +5,6 @@ Imports System.Data.SQLite
 Imports System.IO
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-    'Globales
-
 
 #Region " Export "
 
@@ -740,7 +736,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnShowInExplorer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowInExplorerName.Click
+    Private Sub btnShowInExplorerName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowInExplorerName.Click
         ShowInExplorer(False)
     End Sub
 
@@ -849,7 +845,7 @@ Partial Public Class frmMain
     ''' Runs the text in txtSQLCommands as a single non-query statement. Rows returned by a SELECT
     ''' are discarded, and empty text runs nothing.
     ''' </summary>
-    Private Sub btnAnyDebugFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSQLExecure.Click
+    Private Sub btnSQLExecure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSQLExecure.Click
 
         SetUIBusy()
         Dim myConnection As New SQLiteConnection

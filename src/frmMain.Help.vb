@@ -1,9 +1,7 @@
 Imports System.IO
 Imports System.Data.SQLite
-Imports Subjects.cArgument
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     Private Sub OpenDocumentationFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenDocumentationFolderToolStripMenuItem.Click
         ' Running from a build output folder drops the trailing "\bin", so "...\Subjects\bin"

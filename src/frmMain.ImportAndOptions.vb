@@ -4,7 +4,6 @@ Imports System.Data.SQLite
 Imports System.IO
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
 #Region "Import/Export"
 
@@ -239,12 +238,12 @@ ErrorW2Sql:
     Private Sub txtCSVSeparator_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCSVSeparator.TextChanged
         ' Copied to the shared setting on every keystroke, so the value in use always matches the
         ' box.
-        gszSeparator = txtCSVSeparator.Text.ToString()
+        gszSeparator = txtCSVSeparator.Text
     End Sub
 
     Private Sub txtCSVQuota_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCSVQuota.TextChanged
         ' Copied to the shared setting on every keystroke, like the separator.
-        gszQuota = txtCSVQuota.Text.ToString()
+        gszQuota = txtCSVQuota.Text
     End Sub
 
     ''' <summary>
@@ -315,7 +314,7 @@ ErrorW2Sql:
     ''' Only reports existing subjects found in the chosen CSV and creates no SQL. A read or lookup
     ''' error is shown in a message box.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheckCsvForExistingSubjects.Click
+    Private Sub btnCheckCsvForExistingSubjects_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheckCsvForExistingSubjects.Click
         Dim szRetVal As String
         Dim szArr(,) As String = Nothing
         Dim oCsvRead As CSVParser

@@ -2,7 +2,6 @@ Imports System.Data.SQLite
 Imports System.IO
 
 Partial Public Class frmMain
-    Inherits Form
 
     Public Function RefreshData(Optional bShort As Boolean = False, Optional rowIndex As Integer = -1) As String
         If bInitialzed = False Then Return ""

@@ -3,7 +3,6 @@ Option Explicit On
 Imports System.Data.SQLite
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     Public bChanged As Boolean = True   'Flag to mark changed to table
 
@@ -24,12 +23,8 @@ Partial Public Class frmMain
     ' last directory used with ID search/replace - to be accessed by frmSubject
     Public gszDirID As String = ""
 
-    ' Resource directory
-
     ' program is fully started?
     Private bInitialzed As Boolean = False
-
-    ' Database file
 
     ' Update software directory
     Private gDirUpdateSoftware As String = ""

@@ -3,7 +3,6 @@ Imports System.Data.SQLite
 Imports System.ComponentModel
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Unlike the Click handler below, this only updates the UI and does not reload data.

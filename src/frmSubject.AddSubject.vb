@@ -1,8 +1,7 @@
 Imports System.Data.SQLite
 Partial Public Class frmSubject
-    Inherits System.Windows.Forms.Form
 
-    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddSubject.Click
+    Private Sub btnAddSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddSubject.Click
         AddSubject()
     End Sub
     Private Sub btnUpdateSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateSubject.Click

@@ -1,5 +1,4 @@
 Partial Public Class frmSubject
-    Inherits System.Windows.Forms.Form
 
     Private Sub ExplorerPostfixUpdate()
         Dim szLblDirExp As String = Nothing

@@ -2,7 +2,6 @@ Imports System.Data.SQLite
 Imports System.IO
 
 Partial Public Class frmSubject
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Saves the form into the subjects row whose dbid comes from lblPrimaryKey, then closes the
@@ -418,7 +417,7 @@ Partial Public Class frmSubject
     Private Sub cmbFIL_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFIL.GotFocus
         mlTempInteger = cmbFIL.SelectedIndex
     End Sub
-    Private Sub cmbFIL_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFIL.SelectedIndexChanged
+    Private Sub cmbFIL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFIL.SelectedIndexChanged
         ' The current implant follows the first implant only while the current one is still at
         ' index 0. This relies on both lists holding the same items in the same order.
         If cmbFIL.SelectedIndex <> mlTempInteger And cmbCIL.SelectedIndex = 0 Then cmbCIL.SelectedIndex = cmbFIL.SelectedIndex
@@ -446,7 +445,7 @@ Partial Public Class frmSubject
     ''' Checking "unknown" disables the picker and sets the 1900-01-01 value that is saved as the
     ''' date. Clearing the box only re-enables the picker; the value stays until it is changed.
     ''' </summary>
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownDeL.CheckedChanged
+    Private Sub ckbUnknownDeL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownDeL.CheckedChanged
         If (ckbUnknownDeL.Checked = True) Then
             dtpDeafL.Enabled = False
             dtpDeafL.Text = Format("1900-01-01", "Short Date")
@@ -455,7 +454,7 @@ Partial Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownFOL.CheckedChanged
+    Private Sub ckbUnknownFOL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownFOL.CheckedChanged
         If (ckbUnknownFOL.Checked = True) Then
             dtpFOPL.Enabled = False
             dtpFOPL.Text = Format("1900-01-01", "Short Date")
@@ -464,7 +463,7 @@ Partial Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownLOL.CheckedChanged
+    Private Sub ckbUnknownLOL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownLOL.CheckedChanged
         If (ckbUnknownLOL.Checked = True) Then
             dtpLOPL.Enabled = False
             dtpLOPL.Text = Format("1900-01-01", "Short Date")
@@ -473,7 +472,7 @@ Partial Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownDeR.CheckedChanged
+    Private Sub ckbUnknownDeR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownDeR.CheckedChanged
         If (ckbUnknownDeR.Checked = True) Then
             dtpDeafR.Enabled = False
             dtpDeafR.Text = Format("1900-01-01", "Short Date")
@@ -482,7 +481,7 @@ Partial Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownFOR.CheckedChanged
+    Private Sub ckbUnknownFOR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownFOR.CheckedChanged
         If (ckbUnknownFOR.Checked = True) Then
             dtpFOPR.Enabled = False
             dtpFOPR.Text = Format("1900-01-01", "Short Date")
@@ -491,7 +490,7 @@ Partial Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownLOR.CheckedChanged
+    Private Sub ckbUnknownLOR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownLOR.CheckedChanged
         If (ckbUnknownLOR.Checked = True) Then
             dtpLOPR.Enabled = False
             dtpLOPR.Text = Format("1900-01-01", "Short Date")
@@ -504,7 +503,7 @@ Partial Public Class frmSubject
     ''' Besides the date, both text fields are cleared, so an unchecked-then-checked box never saves
     ''' stale values.
     ''' </summary>
-    Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbNoAgra.CheckedChanged
+    Private Sub ckbNoAgra_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbNoAgra.CheckedChanged
         If (ckbNoAgra.Checked = True) Then
             dtpLastAgra.Enabled = False
             dtpLastAgra.Text = Format("1900-01-01", "Short Date")
@@ -528,7 +527,7 @@ Partial Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownHAL.CheckedChanged
+    Private Sub ckbUnknownHAL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownHAL.CheckedChanged
         If (ckbUnknownHAL.Checked = True) Then
             dtpHAL.Enabled = False
             dtpHAL.Text = Format("1900-01-01", "Short Date")
@@ -536,7 +535,7 @@ Partial Public Class frmSubject
             dtpHAL.Enabled = True
         End If
     End Sub
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownHAR.CheckedChanged
+    Private Sub ckbUnknownHAR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbUnknownHAR.CheckedChanged
         If (ckbUnknownHAR.Checked = True) Then
             dtpHAR.Enabled = False
             dtpHAR.Text = Format("1900-01-01", "Short Date")
@@ -549,7 +548,7 @@ Partial Public Class frmSubject
     ''' Runs on every close, including the one in UpdateSubject, so the window geometry is written
     ''' to the ini file even after a save.
     ''' </summary>
-    Private Sub frmAddSubject_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmSubject_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Options.grectAddSubject.Left = Me.Left
         Options.grectAddSubject.Top = Me.Top
         Options.grectAddSubject.Height = Me.Height

@@ -66,7 +66,7 @@ Public Class CsvTests
                   Assert.Equal(0, OpenHandles(db))
 
                   Answers.Enqueue(csv)
-                  Invoke(f, "Button5_Click")
+                  Invoke(f, "btnCheckCsvForExistingSubjects_Click")
                   Assert.Contains("NH1 -- " & vbTab & "p499 -- " & vbTab & "Smith, John", f.txtSQLCommands.Text)
                   Assert.DoesNotContain("Berg", f.txtSQLCommands.Text)
               End Sub)

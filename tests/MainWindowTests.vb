@@ -232,11 +232,11 @@ Public Class MainWindowTests
                   Dim db = NewDatabase()
                   Dim f = Start(db)
                   f.txtSQLCommands.Text = "UPDATE subjects SET city = 'Wels' WHERE lastname = 'Smith'"
-                  Invoke(f, "btnAnyDebugFunction_Click")
+                  Invoke(f, "btnSQLExecure_Click")
                   Assert.Equal("Wels", Sql(db, "SELECT city FROM subjects WHERE lastname = 'Smith'"))
                   Invoke(f, "btnNull2Empty_Click")
                   Assert.StartsWith("UPDATE subjects SET status='active' WHERE status IS NULL;", f.txtSQLCommands.Text)
-                  Invoke(f, "btnAnyDebugFunction_Click")
+                  Invoke(f, "btnSQLExecure_Click")
                   Assert.Empty(Messages)
                   f.txtSQLCommands.Text = ""
                   Invoke(f, "txtSQLCommands_MouseDoubleClick", f.txtSQLCommands, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
