@@ -1,7 +1,5 @@
 Imports System.Data.SQLite
 
-Imports Subjects.Options
-
 Partial Public Class frmMain
 
     ''' <summary>

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Data.SQLite
 
 Partial Public Class frmMain
 

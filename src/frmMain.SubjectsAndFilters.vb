@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Data.SQLite
-Imports System.ComponentModel
 
 Partial Public Class frmMain
 
